@@ -316,8 +316,6 @@ Partial Class BatchLogView
         Me.lblDetails.ReadOnly = True
         Me.lblDetails.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         Me.lblDetails.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
-        Me.lblDetails.Text = "Details"
-        Me.lblDetails.UseColumnTextForLinkValue = True
         Me.lblDetails.Width = 70
         '
         'BatchProcess

@@ -66,6 +66,8 @@ Public Class BatchLogView
     ''' </summary>
     Public Sub BindData() Implements IBatchLogView.BindData
         Me.bsBatchLogViewer.DataSource = _presenter.BatchLogViewerEntity
+        ' Mono drops the designer's DataMember while the data source is still a type.
+        Me.bsBatchLogViewer.DataMember = "cFilteredBatchLogList"
 
     End Sub
 

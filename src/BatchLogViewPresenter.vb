@@ -171,7 +171,7 @@ Public Class BatchLogViewPresenter
                     StartBatchLogEntity = GroupList.Item(GroupList.Count - 1)
                 End If
                 If Not StartBatchLogEntity Is Nothing Then
-                    batchData.RecordCode = StartBatchLogEntity.RecordCd
+                    batchData.Disposition = StartBatchLogEntity.RecordCd
                     ' A code missing from the cached descriptions falls back to a lookup of that
                     ' single code.
                     If Not _batchCodeDesc Is Nothing AndAlso _batchCodeDesc.Count > 0 AndAlso _batchCodeDesc.ContainsKey(batchData.BatchCd) Then
