@@ -46,7 +46,10 @@ Namespace Microsoft.Practices.CompositeUI.EventBroker
             _ui.CreateControl()
         End Sub
 
+        ''' <summary>Joins the item's subscriptions and publications; a component leaves when disposed.</summary>
         Public Sub Register(item As Object)
+            Dim component = TryCast(item, ComponentModel.IComponent)
+            If component IsNot Nothing Then AddHandler component.Disposed, Sub() Unregister(item)
             For Each method In item.GetType().GetMethods()
                 For Each a As EventSubscriptionAttribute In method.GetCustomAttributes(GetType(EventSubscriptionAttribute), True)
                     _subscriptions.Add(New Subscription With {.Target = item, .Method = method, .Topic = a.Topic, .Thread = a.Thread})
