@@ -65,6 +65,8 @@ Public Class BatchLogView
     ''' Binds control(s) to data
     ''' </summary>
     Public Sub BindData() Implements IBatchLogView.BindData
+        ' Mono keeps the old position for a shorter list, and its grid then moves to a row that is gone.
+        Me.bsBatchLogViewer.Position = 0
         Me.bsBatchLogViewer.DataSource = _presenter.BatchLogViewerEntity
         ' Mono drops the designer's DataMember while the data source is still a type.
         Me.bsBatchLogViewer.DataMember = "cFilteredBatchLogList"

@@ -72,6 +72,18 @@ Public Class BatchLogViewerTests
     End Sub
 
     <Fact>
+    Public Sub SearchReturningFewerRunsThanTheCurrentRowListsThem()
+        Dim view = _host.OpenScreen()
+        ShellHost.Search(view, #12/1/2026#, #12/3/2026 11:59:00 PM#)
+        Grid(view).CurrentCell = Grid(view).Rows(2).Cells("ColBatchProcess")
+        ShellHost.Find(Of ComboBox)(view, "cboBatchProcess").SelectedValue = "ELIGUPD"
+
+        ShellHost.Search(view, #12/1/2026#, #12/3/2026 11:59:00 PM#)
+
+        Assert.Equal({"Eligibility Update"}, ShellHost.Column(Grid(view), "ColBatchProcess"))
+    End Sub
+
+    <Fact>
     Public Sub SearchPastTheMaximumKeepsTheNewestRunsAndSays9558()
         Dim view = _host.OpenScreen()
 
