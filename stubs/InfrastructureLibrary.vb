@@ -60,9 +60,5 @@ End Namespace
 Namespace TALMEBEX.Infrastructure.Library.UI
     Public Class DialogSmartPartInfo
         Inherits WindowSmartPartInfo
-
-        Public Sub New()
-            Modal = True
-        End Sub
     End Class
 End Namespace

@@ -9,7 +9,6 @@ Namespace Microsoft.Practices.CompositeUI.WinForms
 
     Public Class WindowSmartPartInfo
         Public Property Title As String
-        Public Property Modal As Boolean
     End Class
 
     ''' <summary>Shows a view filling its area, in front of the views shown before.</summary>
@@ -30,8 +29,8 @@ Namespace Microsoft.Practices.CompositeUI.WinForms
         End Sub
     End Class
 
-    ''' <summary>Shows each view in a window of its own, titled from the info; a modal one
-    ''' returns when the window closes.</summary>
+    ''' <summary>Shows each view in a dialog of its own, titled from the info, and returns when
+    ''' the dialog closes.</summary>
     Public Class WindowWorkspace
         Implements IWorkspace
         Private ReadOnly _owner As Form
@@ -52,12 +51,8 @@ Namespace Microsoft.Practices.CompositeUI.WinForms
             AddHandler window.FormClosed, Sub() _windows.Remove(view)
             ' Mono disables every other form while a dialog runs, the hosted view too.
             AddHandler window.Shown, Sub() view.Enabled = True
-            If info.Modal Then
-                window.ShowDialog(_owner)
-                window.Dispose()
-            Else
-                window.Show(_owner)
-            End If
+            window.ShowDialog(_owner)
+            window.Dispose()
         End Sub
 
         Public Sub Close(smartPart As Object) Implements IWorkspace.Close
