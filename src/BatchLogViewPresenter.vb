@@ -217,6 +217,7 @@ Public Class BatchLogViewPresenter
     ''' <summary>
     ''' No return type is declared, so this returns a Boolean boxed as Object. It is True only when
     ''' no message was added.
+    ''' Each argument is the label of a date that is missing, or Nothing when that date was entered.
     ''' </summary>
     Public Function Validate(ByVal StartDate As String, ByVal EndDate As String)
         Dim errorMsgSvc As IErrorMessageService = WorkItem.Services.Get(Of IErrorMessageService)(True)
