@@ -69,11 +69,11 @@ Public Class ModuleController
 
     Private Sub RegisterEntityTranslators()
         'Register entity translators
-        Dim loginSvc As ILoginService = WorkItem.Services.[Get](Of ILoginService)(True)
+        Dim loginSvc As ILoginService = WorkItem.Services.Get(Of ILoginService)(True)
 
         Dim stfpid As Guid = loginSvc.GetStfpID()
         Dim sessionId As Guid = loginSvc.GetSessionID()
-        Dim entityTranslatorService As IEntityTranslatorService = WorkItem.Services.[Get](Of IEntityTranslatorService)(True)
+        Dim entityTranslatorService As IEntityTranslatorService = WorkItem.Services.Get(Of IEntityTranslatorService)(True)
         ' Both translators use their parameterless constructors, so they fetch the session, stfp
         ' id and user names themselves through LoginService.
         entityTranslatorService.RegisterEntityTranslator(New BatchLogResultTranslator())

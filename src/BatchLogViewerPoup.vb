@@ -31,7 +31,7 @@ Partial Public Class BatchLogViewerPoup
     ''' ObjectBuilder builds a new presenter and injects it here, which also links the presenter
     ''' back to this view.
     ''' </summary>
-    <[CreateNew]()> _
+    <CreateNew()> _
     Public WriteOnly Property Presenter() As BatchLogViewerPoupPresenter
         Set(ByVal value As BatchLogViewerPoupPresenter)
             ' Set the private field.
