@@ -194,7 +194,7 @@ Public Class BatchLogView
 
                     ' The clicked row index is used as a position in cFilteredBatchLogList, so
                     ' grid rows must stay in list order.
-                    batchLogViewerEntityOBJ = DirectCast(_presenter.BatchLogViewerEntity.cFilteredBatchLogList(e.RowIndex), cBatchLogResult)
+                    batchLogViewerEntityOBJ = _presenter.BatchLogViewerEntity.cFilteredBatchLogList(e.RowIndex)
                     If Not batchLogViewerEntityOBJ Is Nothing Then
                         _presenter.BatchLogDetailPoup(batchLogViewerEntityOBJ.GroupId)
                     End If

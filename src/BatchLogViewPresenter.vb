@@ -70,21 +70,15 @@ Public Class BatchLogViewPresenter
 #End Region
 
     Public Function GetBatchCodes() As cCodeType
-        Dim BatchCodes As cCodeType
-        BatchCodes = _codeService.GetCodeList(172, True, True)
-        Return BatchCodes
+        Return _codeService.GetCodeList(172, True, True)
     End Function
 
     Private Function GetMaximumEntry() As Integer
-        Dim SetEntry As cSystemParameter
-        SetEntry = _systemParamService.GetSystemParameter("System.BatchLogEntryMaximum")
-        Return SetEntry.IntegerValue
+        Return _systemParamService.GetSystemParameter("System.BatchLogEntryMaximum").IntegerValue
     End Function
 
     Public Function GetXMLFileLocation() As String
-        Dim DefaultLocation As cSystemParameter
-        DefaultLocation = _systemParamService.GetSystemParameter("Batch.EBT.ClinicXMLFile.Output.Path")
-        Return DefaultLocation.CharacterValue
+        Return _systemParamService.GetSystemParameter("Batch.EBT.ClinicXMLFile.Output.Path").CharacterValue
     End Function
 
 

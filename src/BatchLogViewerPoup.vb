@@ -68,8 +68,7 @@ Partial Public Class BatchLogViewerPoup
         ' moves the tooltip.
         If e.ColumnIndex = 1 Then
             If Not e.Value Is Nothing AndAlso Not String.IsNullOrEmpty(CStr(e.Value)) Then
-                Dim tooltip As DataGridViewCell = Me.grdBatchLogDetails.Rows(e.RowIndex).Cells(e.ColumnIndex)
-                tooltip.ToolTipText = CStr(e.Value)
+                Me.grdBatchLogDetails.Rows(e.RowIndex).Cells(e.ColumnIndex).ToolTipText = CStr(e.Value)
             End If
         End If
 
