@@ -83,7 +83,7 @@ Public Class BatchLogViewPresenter
 
 
     Public Sub SearchBatchLog(ByVal BatchCd As String, ByVal StartDt As Date?, ByVal StartTime As Date?, ByVal EndDt As Date?, ByVal EndTime As Date?)
-        Dim metadatasetentity As BatchLogResultDatasetEntity
+        Dim batchLogDatasetEntity As BatchLogResultDatasetEntity
         Dim strEnd As String
         Dim strStart As String
         RaiseEvent ShowStatusMessage(Me, New Infrastructure.Interface.EventArgs(Of String)("Loading Batch Log ..."))
@@ -112,8 +112,8 @@ Public Class BatchLogViewPresenter
             EndDt = EndTime.Value.Date
         End If
         ' The service receives both the UTC date and the full UTC time for each end of the range.
-        metadatasetentity = _systemAdminService.SearchBatchLog(BatchCd, StartDt, StartTime, EndDt, EndTime)
-        _batchLogViewerEntity = _translator.Translate(Of cBatchLogResultDatasetEntity)(metadatasetentity)
+        batchLogDatasetEntity = _systemAdminService.SearchBatchLog(BatchCd, StartDt, StartTime, EndDt, EndTime)
+        _batchLogViewerEntity = _translator.Translate(Of cBatchLogResultDatasetEntity)(batchLogDatasetEntity)
         PopulateFilteredList()
         View.BindData()
         ' Passing Nothing for both dates skips the required-date checks, so only the empty-result
@@ -142,7 +142,7 @@ Public Class BatchLogViewPresenter
             _batchCodeDesc = _codeService.GetCodeDescriptions(172)
 
             Dim GroupList As ClientList(Of cBatchLogResult) = New ClientList(Of cBatchLogResult)
-            Dim StartBatchLogEntity As cBatchLogResult = Nothing
+            Dim LastBatchLogEntity As cBatchLogResult = Nothing
             Dim GroupCount As Integer = _batchLogViewerEntity.cFilteredBatchLogList.Count
             Dim MaxEntry As Nullable(Of Integer) = 0
 
@@ -162,10 +162,10 @@ Public Class BatchLogViewPresenter
                 If GroupList.Count > 0 Then
                     ' The last entry found for the group supplies the record code shown for the
                     ' run.
-                    StartBatchLogEntity = GroupList.Item(GroupList.Count - 1)
+                    LastBatchLogEntity = GroupList.Item(GroupList.Count - 1)
                 End If
-                If Not StartBatchLogEntity Is Nothing Then
-                    batchData.Disposition = StartBatchLogEntity.RecordCd
+                If Not LastBatchLogEntity Is Nothing Then
+                    batchData.Disposition = LastBatchLogEntity.RecordCd
                     ' A code missing from the cached descriptions falls back to a lookup of that
                     ' single code.
                     If Not _batchCodeDesc Is Nothing AndAlso _batchCodeDesc.Count > 0 AndAlso _batchCodeDesc.ContainsKey(batchData.BatchCd) Then
