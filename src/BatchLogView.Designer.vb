@@ -30,7 +30,7 @@ Partial Class BatchLogView
         Dim DataGridViewCellStyle11 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle12 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         DataGridViewCellStyle7 = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.grpErrorLogSearch = New System.Windows.Forms.GroupBox()
+        Me.grpBatchLogSearch = New System.Windows.Forms.GroupBox()
         Me.dtmEndTime = New System.Windows.Forms.DateTimePicker()
         Me.dtmStartTime = New System.Windows.Forms.DateTimePicker()
         Me.lblEndtime = New System.Windows.Forms.Label()
@@ -92,7 +92,7 @@ Partial Class BatchLogView
         Me.ModifiedUserNameDataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.ModifiedDateDataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.LocalModifiedDateDataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.grpErrorLogSearch.SuspendLayout()
+        Me.grpBatchLogSearch.SuspendLayout()
         CType(Me.grdBatchLog, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.bsBatchLogViewer, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -119,25 +119,25 @@ Partial Class BatchLogView
         Me.extBase.SetIntegerLength(Me.txtFocus, CType(0, Byte))
         Me.extBase.SetValueType(Me.txtFocus, TALMEBEX.Infrastructure.Control.AcceptedType.String)
         '
-        'grpErrorLogSearch
+        'grpBatchLogSearch
         '
-        Me.grpErrorLogSearch.Controls.Add(Me.dtmEndTime)
-        Me.grpErrorLogSearch.Controls.Add(Me.dtmStartTime)
-        Me.grpErrorLogSearch.Controls.Add(Me.lblEndtime)
-        Me.grpErrorLogSearch.Controls.Add(Me.lblStartTime)
-        Me.grpErrorLogSearch.Controls.Add(Me.btnLoadRefresh)
-        Me.grpErrorLogSearch.Controls.Add(Me.dtmStartDate)
-        Me.grpErrorLogSearch.Controls.Add(Me.cboBatchProcess)
-        Me.grpErrorLogSearch.Controls.Add(Me.lblEndDate)
-        Me.grpErrorLogSearch.Controls.Add(Me.lblBatchProcess)
-        Me.grpErrorLogSearch.Controls.Add(Me.lblStartDate)
-        Me.grpErrorLogSearch.Controls.Add(Me.dtmEndDate)
-        Me.grpErrorLogSearch.Location = New System.Drawing.Point(10, 26)
-        Me.grpErrorLogSearch.Name = "grpErrorLogSearch"
-        Me.grpErrorLogSearch.Size = New System.Drawing.Size(764, 99)
-        Me.grpErrorLogSearch.TabIndex = 402
-        Me.grpErrorLogSearch.TabStop = False
-        Me.grpErrorLogSearch.Text = "Search"
+        Me.grpBatchLogSearch.Controls.Add(Me.dtmEndTime)
+        Me.grpBatchLogSearch.Controls.Add(Me.dtmStartTime)
+        Me.grpBatchLogSearch.Controls.Add(Me.lblEndtime)
+        Me.grpBatchLogSearch.Controls.Add(Me.lblStartTime)
+        Me.grpBatchLogSearch.Controls.Add(Me.btnLoadRefresh)
+        Me.grpBatchLogSearch.Controls.Add(Me.dtmStartDate)
+        Me.grpBatchLogSearch.Controls.Add(Me.cboBatchProcess)
+        Me.grpBatchLogSearch.Controls.Add(Me.lblEndDate)
+        Me.grpBatchLogSearch.Controls.Add(Me.lblBatchProcess)
+        Me.grpBatchLogSearch.Controls.Add(Me.lblStartDate)
+        Me.grpBatchLogSearch.Controls.Add(Me.dtmEndDate)
+        Me.grpBatchLogSearch.Location = New System.Drawing.Point(10, 26)
+        Me.grpBatchLogSearch.Name = "grpBatchLogSearch"
+        Me.grpBatchLogSearch.Size = New System.Drawing.Size(764, 99)
+        Me.grpBatchLogSearch.TabIndex = 402
+        Me.grpBatchLogSearch.TabStop = False
+        Me.grpBatchLogSearch.Text = "Search"
         '
         'dtmEndTime
         '
@@ -716,27 +716,27 @@ Partial Class BatchLogView
         Me.ClientSize = New System.Drawing.Size(800, 500)
         Me.Controls.Add(Me.grdBatchLog)
         Me.Controls.Add(Me.lblBatchLogEntries)
-        Me.Controls.Add(Me.grpErrorLogSearch)
+        Me.Controls.Add(Me.grpBatchLogSearch)
         Me.HeaderText = "Batch Log Viewer"
         Me.hpHelp.SetHelpKeyword(Me, "/System_Administration_Panels/System_Wide_Panels/Batch_Log_Viewer_Panel.htm")
         Me.hpHelp.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.Topic)
         Me.Name = "BatchLogView"
         Me.hpHelp.SetShowHelp(Me, True)
-        Me.Controls.SetChildIndex(Me.grpErrorLogSearch, 0)
+        Me.Controls.SetChildIndex(Me.grpBatchLogSearch, 0)
         Me.Controls.SetChildIndex(Me.lblBatchLogEntries, 0)
         Me.Controls.SetChildIndex(Me.lblmodifiedDate, 0)
         Me.Controls.SetChildIndex(Me.lblModifiedUser, 0)
         Me.Controls.SetChildIndex(Me.txtFocus, 0)
         Me.Controls.SetChildIndex(Me.grdBatchLog, 0)
-        Me.grpErrorLogSearch.ResumeLayout(False)
-        Me.grpErrorLogSearch.PerformLayout()
+        Me.grpBatchLogSearch.ResumeLayout(False)
+        Me.grpBatchLogSearch.PerformLayout()
         CType(Me.grdBatchLog, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.bsBatchLogViewer, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents grpErrorLogSearch As System.Windows.Forms.GroupBox
+    Friend WithEvents grpBatchLogSearch As System.Windows.Forms.GroupBox
     Friend WithEvents btnLoadRefresh As System.Windows.Forms.Button
     Friend WithEvents dtmStartDate As TALMEBEX.Infrastructure.Control.WICDateTimePicker
     Friend WithEvents cboBatchProcess As TALMEBEX.Infrastructure.Control.WICComboBox
